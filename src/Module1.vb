@@ -37,43 +37,46 @@ Module Module1
         Dim ltr As New XmlTextReader("FavManExt.xml")
 
         With ltr
-            Do While .Read()
-                Select Case .NodeType
-                    Case XmlNodeType.Element
-                        If .AttributeCount > 0 Then
-                            ' sind Attribute vorhanden?
-                            ' alle Attribute durchlaufen und bearbeiten:
-                            Do While .MoveToNextAttribute()
-                                Select Case .Name
-                                    Case "Port"
-                                        Form1.gpsPort.Text = .Value
-                                    Case "Baud"
-                                        Form1.gpsBaud.Text = .Value
-                                    Case "Format"
-                                        ' A value other than the two known strings leaves both
-                                        ' radio buttons unchanged.
-                                        Select Case .Value
-                                            Case "dd.mm.mmm"
-                                                Form1.RadioButton2.Checked = True
-                                            Case "dd.sssss"
-                                                Form1.RadioButton1.Checked = True
-                                        End Select
-                                    Case "Pfad"
-                                        Form1.txtFavorites.Text = .Value
-                                End Select
-                            Loop
-                        End If
-                    ' A file written by EinstellungSpeichern holds no text or comment nodes,
-                    ' because all its values are attributes.
-                    Case XmlNodeType.Text
-                        'Text
-                        MsgBox("Es folgt ein Text: " + .Value)
-                    Case XmlNodeType.Comment
-                        'Kommentar
-                        MsgBox("Es folgt ein Kommentar: " + .Value)
-                End Select
-            Loop
-            .Close()
+            Try
+                Do While .Read()
+                    Select Case .NodeType
+                        Case XmlNodeType.Element
+                            If .AttributeCount > 0 Then
+                                ' sind Attribute vorhanden?
+                                ' alle Attribute durchlaufen und bearbeiten:
+                                Do While .MoveToNextAttribute()
+                                    Select Case .Name
+                                        Case "Port"
+                                            Form1.gpsPort.Text = .Value
+                                        Case "Baud"
+                                            Form1.gpsBaud.Text = .Value
+                                        Case "Format"
+                                            ' A value other than the two known strings leaves both
+                                            ' radio buttons unchanged.
+                                            Select Case .Value
+                                                Case "dd.mm.mmm"
+                                                    Form1.RadioButton2.Checked = True
+                                                Case "dd.sssss"
+                                                    Form1.RadioButton1.Checked = True
+                                            End Select
+                                        Case "Pfad"
+                                            Form1.txtFavorites.Text = .Value
+                                    End Select
+                                Loop
+                            End If
+                        ' A file written by EinstellungSpeichern holds no text or comment nodes,
+                        ' because all its values are attributes.
+                        Case XmlNodeType.Text
+                            'Text
+                            MsgBox("Es folgt ein Text: " + .Value)
+                        Case XmlNodeType.Comment
+                            'Kommentar
+                            MsgBox("Es folgt ein Kommentar: " + .Value)
+                    End Select
+                Loop
+            Finally
+                .Close()
+            End Try
         End With
 
     End Sub

@@ -59,24 +59,41 @@ Public Class Module1Tests
         End With
     End Sub
 
+    <Fact>
+    Public Sub LadenEinerAbgebrochenenDateiGibtSieWiederFrei()
+        File.WriteAllText("FavManExt.xml", "<Einstellung><GPS Port=""COM3"" Baud=""48")
+        Assert.Throws(Of XmlException)(Sub() EinstellungLaden())
+
+        EinstellungSpeichern()
+        Assert.Contains("<MN6", File.ReadAllText("FavManExt.xml"))
+    End Sub
+
     <Theory>
-    <InlineData(True)>
-    <InlineData(False)>
-    Public Sub StartLaedtNurEineVorhandeneDatei(ByVal dateiDa As Boolean)
+    <InlineData(True, True)>
+    <InlineData(False, True)>
+    <InlineData(True, False)>
+    Public Sub StartLaedtNurEineVorhandeneDatei(ByVal dateiDa As Boolean, ByVal ganz As Boolean)
         If dateiDa Then DateiSchreiben("dd.mm.mmm")
+        ' A save broken off partway leaves a file that ends inside the GPS element.
+        If Not ganz Then File.WriteAllText("FavManExt.xml", File.ReadAllText("FavManExt.xml").Remove(30))
+        ' The message on a broken file is closed as soon as it shows.
+        Dim uhr As New Windows.Forms.Timer With {.Interval = 100, .Enabled = Not ganz}
+        AddHandler uhr.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Last().Close()
         ' Mono catches what the Load handler throws and hands it to Application.ThreadException.
         Dim fehler As Exception = Nothing
         Dim behandler As Threading.ThreadExceptionEventHandler = Sub(s, e) fehler = e.Exception
         AddHandler Windows.Forms.Application.ThreadException, behandler
         My.Forms.Form1.Show()
         RemoveHandler Windows.Forms.Application.ThreadException, behandler
+        uhr.Dispose()
 
         Assert.Null(fehler)
 
+        Dim geladen = dateiDa And ganz
         With My.Forms.Form1
-            Assert.Equal(If(dateiDa, "COM3", ""), .gpsPort.Text)
-            Assert.Equal(If(dateiDa, "\Favoriten", ""), .txtFavorites.Text)
-            Assert.Equal(dateiDa, .RadioButton2.Checked)
+            Assert.Equal(If(geladen, "COM3", ""), .gpsPort.Text)
+            Assert.Equal(If(geladen, "\Favoriten", ""), .txtFavorites.Text)
+            Assert.Equal(geladen, .RadioButton2.Checked)
         End With
     End Sub
 
